@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class UserEdit
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -2213,4 +2229,188 @@ Partial Class UserEdit
 
     End Sub
 
+    Friend WithEvents UserEditTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents UserDisabledCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents UserAMKASizigouTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents UserIBANTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserAMDIASTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents UserAMOGATextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents ClearIDDateButton As System.Windows.Forms.Button
+    Friend WithEvents ClearBirthDateButton As System.Windows.Forms.Button
+    Friend WithEvents UserAMOAEETextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents UserAMIKATextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents UserAMKATextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents UserOnomaSizigouTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEponimoSizigouTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents UserAFMSizigouTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserDOYTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents UserEmailTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents UserKinitoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEidosTautotitasComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents UserHmerominiaEkdosisDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents UserEkdousaArxiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents UserADTTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents UserHmerominiaGennisisDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents UserToposGennisisTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents UserOnomaMiterasTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEponimoMiterasTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents UserOnomaPateraTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEponimoPateraTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents UserOnomaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEponimoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents UserAFMTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents UserKatoikiaEksoterikoXoraTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserKatoikiaEksoterikoPoliTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents UserKatoikiaEksoterikoCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents UserKatoikiaStatheroTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserKatoikiaPoliTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents UserKatoikiaTKTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserKatoikiaPerioxiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents UserKatoikiaArithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserKatoikiaOdosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents ClearBusinessStartDateButton As System.Windows.Forms.Button
+    Friend WithEvents UserEpagelmaEnarxiDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents UserEpagelmaPerigrafiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents UserEpagelmaStatheroTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEpagelmaPoliTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents UserEpagelmaTKTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEpagelmaPerioxiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents UserEpagelmaArithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEpagelmaOdosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents UserOAEDKleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents UserOAEDShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents UserOAEDPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserOAEDUsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents UserKEAO2TameioComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents UserKEAO2KleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents UserKEAO2ShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents UserKEAO2PasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserKEAO2UsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents UserKEAO1TameioComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents UserKEAO1KleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents UserKEAO1ShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents UserKEAO1PasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserKEAO1UsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents UserGEMIKleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents UserGEMIShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents UserGEMIPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserGEMIUsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents UserEpimelitirioKleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents UserEpimelitirioShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents UserEpimelitirioPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserEpimelitirioUsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents UserIKAKleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents UserIKAShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents UserIKAPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserIKAUsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents UserTaxisKleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents UserTaxisShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents UserTaxisPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserTaxisUsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents UserOAEEKleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents UserOAEEShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents UserOAEEPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserOAEEUsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents UserERMISKleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents UserERMISShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents UserERMISPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserERMISUsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents UserDimosKleidarithmosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents UserDimosShowPassButton As System.Windows.Forms.Button
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents UserDimosPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserDimosUsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents UserImageList As System.Windows.Forms.ImageList
+    Friend WithEvents ToolsToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents AddFromGPPSToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ClearToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cancel As System.Windows.Forms.Button
+    Friend WithEvents OK As System.Windows.Forms.Button
 End Class

@@ -296,15 +296,15 @@ Partial Public Class UserEdit
     ''' Passes the same 1 Jan 1900 marker that WriteUserInfo saves for an unset date, so the picker
     ''' shows as blank.
     ''' </summary>
-    Private Sub ClearBirthDateButton_Click(sender As Object, e As EventArgs)
+    Private Sub ClearBirthDateButton_Click(sender As Object, e As EventArgs) Handles ClearBirthDateButton.Click
         FillDateValueOrBlank(DateSerial(1900, 1, 1), UserHmerominiaGennisisDateTimePicker)
     End Sub
 
-    Private Sub ClearIDDateButton_Click(sender As Object, e As EventArgs)
+    Private Sub ClearIDDateButton_Click(sender As Object, e As EventArgs) Handles ClearIDDateButton.Click
         FillDateValueOrBlank(DateSerial(1900, 1, 1), UserHmerominiaEkdosisDateTimePicker)
     End Sub
 
-    Private Sub ClearBusinessStartDateButton_Click(sender As Object, e As EventArgs)
+    Private Sub ClearBusinessStartDateButton_Click(sender As Object, e As EventArgs) Handles ClearBusinessStartDateButton.Click
         FillDateValueOrBlank(DateSerial(1900, 1, 1), UserEpagelmaEnarxiDateTimePicker)
     End Sub
 
@@ -312,62 +312,62 @@ Partial Public Class UserEdit
     ''' Giving a real format takes the picker out of the blank state. Even focusing it without
     ''' changing the date makes WriteUserInfo save its current Value.
     ''' </summary>
-    Private Sub UserHmerominiaGennisisDateTimePicker_GotFocus(sender As Object, e As EventArgs)
+    Private Sub UserHmerominiaGennisisDateTimePicker_GotFocus(sender As Object, e As EventArgs) Handles UserHmerominiaGennisisDateTimePicker.GotFocus
         UserHmerominiaGennisisDateTimePicker.CustomFormat = "dd/MM/yyyy"
     End Sub
 
     ''' <summary>
     ''' Picking a date also ends the blank state, so the chosen value is saved.
     ''' </summary>
-    Private Sub UserHmerominiaGennisisDateTimePicker_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub UserHmerominiaGennisisDateTimePicker_ValueChanged(sender As Object, e As EventArgs) Handles UserHmerominiaGennisisDateTimePicker.ValueChanged
         UserHmerominiaGennisisDateTimePicker.CustomFormat = "dd/MM/yyyy"
     End Sub
 
-    Private Sub UserHmerominiaEkdosisDateTimePicker_GotFocus(sender As Object, e As EventArgs)
+    Private Sub UserHmerominiaEkdosisDateTimePicker_GotFocus(sender As Object, e As EventArgs) Handles UserHmerominiaEkdosisDateTimePicker.GotFocus
         UserHmerominiaEkdosisDateTimePicker.CustomFormat = "dd/MM/yyyy"
     End Sub
 
-    Private Sub UserHmerominiaEkdosisDateTimePicker_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub UserHmerominiaEkdosisDateTimePicker_ValueChanged(sender As Object, e As EventArgs) Handles UserHmerominiaEkdosisDateTimePicker.ValueChanged
         UserHmerominiaEkdosisDateTimePicker.CustomFormat = "dd/MM/yyyy"
     End Sub
 
-    Private Sub UserEpagelmaEnarxiDateTimePicker_GotFocus(sender As Object, e As EventArgs)
+    Private Sub UserEpagelmaEnarxiDateTimePicker_GotFocus(sender As Object, e As EventArgs) Handles UserEpagelmaEnarxiDateTimePicker.GotFocus
         UserEpagelmaEnarxiDateTimePicker.CustomFormat = "dd/MM/yyyy"
     End Sub
 
-    Private Sub UserEpagelmaEnarxiDateTimePicker_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub UserEpagelmaEnarxiDateTimePicker_ValueChanged(sender As Object, e As EventArgs) Handles UserEpagelmaEnarxiDateTimePicker.ValueChanged
         UserEpagelmaEnarxiDateTimePicker.CustomFormat = "dd/MM/yyyy"
     End Sub
 
-    Private Sub UserTaxisShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserTaxisShowPassButton_Click(sender As Object, e As EventArgs) Handles UserTaxisShowPassButton.Click
         ShowPasswordStyleOrNot(UserTaxisPasswordTextBox)
     End Sub
 
-    Private Sub UserIKAShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserIKAShowPassButton_Click(sender As Object, e As EventArgs) Handles UserIKAShowPassButton.Click
         ShowPasswordStyleOrNot(UserIKAPasswordTextBox)
     End Sub
 
-    Private Sub UserOAEEShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserOAEEShowPassButton_Click(sender As Object, e As EventArgs) Handles UserOAEEShowPassButton.Click
         ShowPasswordStyleOrNot(UserOAEEPasswordTextBox)
     End Sub
 
-    Private Sub UserEpimelitirioShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserEpimelitirioShowPassButton_Click(sender As Object, e As EventArgs) Handles UserEpimelitirioShowPassButton.Click
         ShowPasswordStyleOrNot(UserEpimelitirioPasswordTextBox)
     End Sub
 
-    Private Sub UserDimosShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserDimosShowPassButton_Click(sender As Object, e As EventArgs) Handles UserDimosShowPassButton.Click
         ShowPasswordStyleOrNot(UserDimosPasswordTextBox)
     End Sub
 
-    Private Sub UserERMISShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserERMISShowPassButton_Click(sender As Object, e As EventArgs) Handles UserERMISShowPassButton.Click
         ShowPasswordStyleOrNot(UserERMISPasswordTextBox)
     End Sub
 
-    Private Sub UserOAEDShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserOAEDShowPassButton_Click(sender As Object, e As EventArgs) Handles UserOAEDShowPassButton.Click
         ShowPasswordStyleOrNot(UserOAEDPasswordTextBox)
     End Sub
 
-    Private Sub UserKEAOShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserKEAOShowPassButton_Click(sender As Object, e As EventArgs) Handles UserKEAO1ShowPassButton.Click
         ShowPasswordStyleOrNot(UserKEAO1PasswordTextBox)
     End Sub
 
@@ -375,7 +375,7 @@ Partial Public Class UserEdit
     ''' Validation runs before anything is written. A failed check leaves UsersInfo and the exported
     ''' data untouched and the dialog open.
     ''' </summary>
-    Private Sub OK_Click(sender As Object, e As EventArgs)
+    Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
         If CheckForErrors() Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         ' The record must be in UsersInfo before ExportAll runs, or the saved output would miss
@@ -387,14 +387,54 @@ Partial Public Class UserEdit
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub UserGEMIShowPassButton_Click(sender As Object, e As EventArgs)
+    Private Sub UserGEMIShowPassButton_Click(sender As Object, e As EventArgs) Handles UserGEMIShowPassButton.Click
         ShowPasswordStyleOrNot(UserGEMIPasswordTextBox)
     End Sub
 
     ''' <summary>
     ''' Clears the fields only. The record index in OK.Tag stays the same.
     ''' </summary>
-    Private Sub ClearToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub ClearToolStripButton_Click(sender As Object, e As EventArgs) Handles ClearToolStripButton.Click
         ClearAll()
+    End Sub
+    Private Sub UserKEAO2ShowPassButton_Click(sender As Object, e As EventArgs) Handles UserKEAO2ShowPassButton.Click
+        ShowPasswordStyleOrNot(UserKEAO2PasswordTextBox)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the typed characters of a password box, or hides them again.
+    ''' </summary>
+    Private Sub ShowPasswordStyleOrNot(thetextbox As TextBox)
+        thetextbox.UseSystemPasswordChar = Not thetextbox.UseSystemPasswordChar
+    End Sub
+
+    ''' <summary>
+    ''' Empties every field of the card: dates go blank as FillDateValueOrBlank leaves them, the ID
+    ''' type goes to none and each KEAO fund to its first entry (no fund), and the client is active.
+    ''' </summary>
+    Public Sub ClearAll()
+        ClearControls(Me)
+        UserEidosTautotitasComboBox.SelectedIndex = -1
+        UserKEAO1TameioComboBox.SelectedIndex = 0
+        UserKEAO2TameioComboBox.SelectedIndex = 0
+        UserDisabledCheckBox.Checked = True
+    End Sub
+
+    Private Sub ClearControls(parent As Control)
+        For Each thecontrol As Control In parent.Controls
+            If TypeOf thecontrol Is TextBox Then thecontrol.Text = ""
+            If TypeOf thecontrol Is CheckBox Then CType(thecontrol, CheckBox).Checked = False
+            If TypeOf thecontrol Is DateTimePicker Then FillDateValueOrBlank(DateSerial(1900, 1, 1), thecontrol)
+            ClearControls(thecontrol)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Signs in to TAXISnet with the card's username and password (AddInfoFromGGPS goes to the
+    ''' sign-in page first when needed) and copies the client's details back into the card.
+    ''' </summary>
+    Private Sub AddFromGPPSToolStripButton_Click(sender As Object, e As EventArgs) Handles AddFromGPPSToolStripButton.Click
+        AddInfoFromGGPS.AddInfoWebBrowser.Navigate(New System.Uri("https://www1.gsis.gr/taxisnet/mytaxisnet/protected/modificationElementsVatForm.htm"))
+        AddInfoFromGGPS.ShowDialog()
     End Sub
 End Class
