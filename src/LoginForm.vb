@@ -49,7 +49,7 @@ Public Class LoginForm
             End If
 
             IntroCodeCrypt = EncryptLog(first)
-            PassMePlease = IntroCodeCrypt
+            PassMePlease = first
 
 
             ExportAll()

@@ -43,19 +43,32 @@ Module UI
                                         body()
                                     Catch ex As Exception
                                         failure = ex
+                                    Finally
+                                        CloseAll()
                                     End Try
                                 End Sub, MethodInvoker))
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
     Private Sub Reset()
+        Answers.Clear() : Handled.Clear() : Captions.Clear()
+        For Each name As String In Directory.GetFiles(DataDirectory, "mtf4*").Concat(Directory.GetFiles(DataDirectory, "up411.txt"))
+            File.Delete(name)
+        Next
+        Restart()
+    End Sub
+
+    Private Sub CloseAll()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
-        Answers.Clear() : Handled.Clear() : Captions.Clear()
-        For Each name As String In Directory.GetFiles(RealDirectoryPath(), "mtf4*").Concat(Directory.GetFiles(RealDirectoryPath(), "up411.txt"))
-            File.Delete(name)
-        Next
+    End Sub
+
+    Public ReadOnly DataDirectory As String = Path.GetDirectoryName(GetType(DataUsers).Assembly.Location) & "/"
+
+    ''' <summary>Closes every window and forgets what the program held in memory, as a new start of the program does.</summary>
+    Public Sub Restart()
+        CloseAll()
         UsersInfo.Clear()
         PassMePlease = "" : IntroCodeCrypt = "" : DatabaseVersion = 2
         YDText = "" : EksousiodotisiText = "" : EksousiodotisiPerson = "" : EksousiodotisiFatherName = "" : EksousiodotisiAFM = "" : EksousiodotisiAT = ""
@@ -64,8 +77,8 @@ Module UI
     ''' <summary>Queues answers for the next modal forms: a button's text, "=text" to type into an InputBox, or an action.</summary>
     Public Sub Reply(ParamArray replies As Object())
         For Each r As Object In replies
-            If TypeOf r Is Action(Of Form) Then
-                Answers.Enqueue(r)
+            If TypeOf r Is [Delegate] Then
+                Answers.Enqueue(Sub(f) CType(r, [Delegate]).DynamicInvoke(f))
             ElseIf CStr(r).StartsWith("=") Then
                 Dim typed As String = Mid(r, 2)
                 Answers.Enqueue(Sub(f)
