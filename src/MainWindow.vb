@@ -420,7 +420,7 @@ Public Class MainWindow
                     Next
                 End If
             Case "YD"
-                Dim bmpView1 As New Bitmap(My.Application.Info.DirectoryPath & "\forms\yd.png")
+                Dim bmpView1 As New Bitmap(IO.Path.Combine(My.Application.Info.DirectoryPath, "forms", "yd.png"))
                 e.Graphics.DrawImage(bmpView1, rectorgin)
 
                 Dim ydposition As Integer = 315
