@@ -351,7 +351,7 @@ Public Class MainWindow
         YDHmerominiaGennisis = ActiveUserInfo.HmerominiaGennisis.ToShortDateString
         YDHmerominiaGennisisEpi = YDHmerominiaGennisis
         If ActiveUserInfo.HmerominiaGennisis = DateSerial(1900, 1, 1) Then
-            YDHmerominiaGennisis = ""
+            YDHmerominiaGennisisEpi = ""
         Else
             YDHmerominiaGennisisEpi = SayDate(YDHmerominiaGennisis)
         End If
