@@ -1139,7 +1139,8 @@ Module MyTaxFriendModule
     '===================================================================== Open Link
     Public Sub OpenExternalLink(thelink As String)
         Try
-            System.Diagnostics.Process.Start(thelink)
+            ' Mono 6.8 finds xdg-open for an address but never runs it, so on Unix it is run by name.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then System.Diagnostics.Process.Start("xdg-open", """" & thelink & """") Else System.Diagnostics.Process.Start(thelink)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Αποτυχία")
         End Try
