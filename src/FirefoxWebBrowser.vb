@@ -3,12 +3,14 @@ Public Class FirefoxWebBrowser
     Private ReadOnly ResultIds As String() = {"amka", "amefka", "afm", "surname", "name", "father", "mother", "birthdate", "indication"}
 
     ''' <summary>
-    ''' Opens the address of ActiveService from services.dat. The callers set ActiveStep to 1 right
-    ''' after Show, before the first page arrives.
+    ''' Opens the address of ActiveService from services.dat, signed out first so that it signs in
+    ''' as the chosen client. The callers set ActiveStep to 1 right after Show, before the first
+    ''' page arrives. Show on a window already open does not load it again.
     ''' </summary>
     Private Sub FirefoxWebBrowser_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim service = ServicesData.Find(Function(s) s.ServiceTag = ActiveService)
         If service IsNot Nothing Then Me.Text = service.ServiceText
+        Gecko.CookieManager.RemoveAll()
         GeckoWebBrowser1.Navigate(GetServiceURL(ActiveService))
     End Sub
 

@@ -1,8 +1,8 @@
 ' Stand-in for the Geckofx browser engine (namespace Gecko), which no package registry here serves.
 ' Only the members the program calls, named as in the engine's .NET API: GeckoWebBrowser.Navigate, Document,
 ' DocumentCompleted (Gecko.Events.GeckoDocumentCompletedEventArgs); GeckoDocument.GetElementById, TextContent;
-' GeckoElement.GetAttribute, TextContent; Gecko.DOM.GeckoInputElement.Value, Form; Gecko.DOM.GeckoFormElement.submit.
-' It loads pages over HTTP (with cookies), reads the elements that carry an id, the inputs and the forms, sends a
+' GeckoElement.GetAttribute, TextContent; Gecko.DOM.GeckoInputElement.Value, Form; Gecko.DOM.GeckoFormElement.submit; CookieManager.RemoveAll.
+' It loads pages over HTTP (cookies shared by all browsers, as in one profile), reads the elements that carry an id, the inputs and the forms, sends a
 ' form's fields (GET or POST), raises DocumentCompleted on the UI thread after each load, and draws the page's
 ' text and fields as labels and text boxes, so that what was typed can be seen. No scripts, no styles, no images.
 Namespace Gecko
@@ -11,7 +11,7 @@ Namespace Gecko
         Public Event DocumentCompleted As EventHandler(Of Events.GeckoDocumentCompletedEventArgs)
         Public Property Document As GeckoDocument
         Public Property Url As Uri
-        Private ReadOnly Cookies As New CookieContainer
+        Friend Shared Cookies As New CookieContainer
         Private ReadOnly Page As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .AutoScroll = True, .BackColor = Drawing.Color.White}
 
         Public Sub New()
@@ -77,13 +77,19 @@ Namespace Gecko
         End Sub
     End Class
 
+    Public NotInheritable Class CookieManager
+        Public Shared Sub RemoveAll()
+            GeckoWebBrowser.Cookies = New CookieContainer
+        End Sub
+    End Class
+
     Public Class GeckoDocument
         Friend ReadOnly Items As New List(Of Object) ' the page's lines of text (String) and fields, in order
         Private ReadOnly ById As New Dictionary(Of String, GeckoElement)
         Public ReadOnly Property TextContent As String
 
         Friend Sub New(browser As GeckoWebBrowser, address As Uri, html As String)
-            html = Regex.Replace(html, "<!--.*?-->|<(script|style)\b.*?</\1\s*>", "", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
+            html = Regex.Replace(html, "<!--.*?-->|<(script|style|title)\b.*?</\1\s*>", "", RegexOptions.Singleline Or RegexOptions.IgnoreCase)
             Dim form As DOM.GeckoFormElement = Nothing, line = "", all As New Text.StringBuilder
             For Each m As Match In Regex.Matches(html, "<(/?)([a-zA-Z][a-zA-Z0-9]*)([^>]*)>|([^<]+)")
                 If m.Groups(4).Success Then
