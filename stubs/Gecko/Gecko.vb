@@ -1,10 +1,11 @@
-' Stand-in for the Geckofx browser engine (namespace Gecko), which no package registry here serves.
-' Only the members the program calls, named as in the engine's .NET API: GeckoWebBrowser.Navigate, Document,
+' Stand-in for the Geckofx browser engine (namespace Gecko), which no package registry here serves. Only the
+' members the program calls, named as in the engine's .NET API: GeckoWebBrowser.Navigate, Document, Url,
 ' DocumentCompleted (Gecko.Events.GeckoDocumentCompletedEventArgs); GeckoDocument.GetElementById, TextContent;
-' GeckoElement.GetAttribute, TextContent; Gecko.DOM.GeckoInputElement.Value, Form; Gecko.DOM.GeckoFormElement.submit; CookieManager.RemoveAll.
-' It loads pages over HTTP (cookies shared by all browsers, as in one profile), reads the elements that carry an id, the inputs and the forms, sends a
-' form's fields (GET or POST), raises DocumentCompleted on the UI thread after each load, and draws the page's
-' text and fields as labels and text boxes, so that what was typed can be seen. No scripts, no styles, no images.
+' GeckoElement.GetAttribute, TextContent; Gecko.DOM.GeckoInputElement.Value, Form; Gecko.DOM.GeckoFormElement.submit;
+' CookieManager.RemoveAll. It loads pages over HTTP (cookies shared by all browsers, as in one profile), reads the
+' elements that carry an id, the inputs and the forms, sends a form's fields (GET or POST), raises DocumentCompleted
+' on the UI thread after each load, and draws the page's text and fields as labels and text boxes, so that what
+' was typed can be seen. No scripts, no styles, no images.
 Namespace Gecko
     Public Class GeckoWebBrowser
         Inherits Control
@@ -112,15 +113,15 @@ Namespace Gecko
                 Next
                 Dim element As GeckoElement
                 If tag = "form" Then
-                    form = New DOM.GeckoFormElement(tag, attributes) With {.Browser = browser, .Address = address}
+                    form = New DOM.GeckoFormElement(attributes) With {.Browser = browser, .Address = address}
                     element = form
                 ElseIf tag = "input" Then
-                    Dim input As New DOM.GeckoInputElement(tag, attributes) With {.Form = form}
+                    Dim input As New DOM.GeckoInputElement(attributes) With {.Form = form}
                     If form IsNot Nothing Then form.Fields.Add(input)
                     If input.Type <> "hidden" Then Items.Add(input)
                     element = input
                 Else
-                    element = New GeckoElement(tag, attributes)
+                    element = New GeckoElement(attributes)
                     Dim close = html.IndexOf("</" & tag, m.Index + m.Length, StringComparison.OrdinalIgnoreCase)
                     If close > 0 Then element.TextContent = WebUtility.HtmlDecode(Regex.Replace(html.Substring(m.Index + m.Length, close - m.Index - m.Length), "<[^>]*>", "")).Trim()
                 End If
@@ -139,11 +140,10 @@ Namespace Gecko
 
     Public Class GeckoElement
         Friend ReadOnly Attributes As Dictionary(Of String, String)
-        Public ReadOnly Property TagName As String
         Public Property TextContent As String = ""
 
-        Friend Sub New(tag As String, attributes As Dictionary(Of String, String))
-            TagName = tag.ToUpper() : Me.Attributes = attributes
+        Friend Sub New(attributes As Dictionary(Of String, String))
+            Me.Attributes = attributes
         End Sub
 
         Public Function GetAttribute(name As String) As String
@@ -159,8 +159,8 @@ Namespace Gecko
             Public Property Form As GeckoFormElement
             Friend Box As TextBox ' the drawn field, which holds the live value
 
-            Friend Sub New(tag As String, attributes As Dictionary(Of String, String))
-                MyBase.New(tag, attributes)
+            Friend Sub New(attributes As Dictionary(Of String, String))
+                MyBase.New(attributes)
             End Sub
 
             Public ReadOnly Property Type As String
@@ -184,8 +184,8 @@ Namespace Gecko
             Friend ReadOnly Fields As New List(Of GeckoInputElement)
             Friend Browser As GeckoWebBrowser, Address As Uri
 
-            Friend Sub New(tag As String, attributes As Dictionary(Of String, String))
-                MyBase.New(tag, attributes)
+            Friend Sub New(attributes As Dictionary(Of String, String))
+                MyBase.New(attributes)
             End Sub
 
             Public Sub submit()
