@@ -411,6 +411,7 @@ Partial Public Class UserEdit
     ''' <summary>
     ''' Empties every field of the card: dates go blank as FillDateValueOrBlank leaves them, the ID
     ''' type goes to none and each KEAO fund to its first entry (no fund), and the client is active.
+    ''' A picker's value moves to now, so a record's date filled in next always raises ValueChanged.
     ''' </summary>
     Public Sub ClearAll()
         ClearControls(Me)
@@ -424,7 +425,7 @@ Partial Public Class UserEdit
         For Each thecontrol As Control In parent.Controls
             If TypeOf thecontrol Is TextBox Then thecontrol.Text = ""
             If TypeOf thecontrol Is CheckBox Then CType(thecontrol, CheckBox).Checked = False
-            If TypeOf thecontrol Is DateTimePicker Then FillDateValueOrBlank(DateSerial(1900, 1, 1), thecontrol)
+            If TypeOf thecontrol Is DateTimePicker Then CType(thecontrol, DateTimePicker).Value = Now : FillDateValueOrBlank(DateSerial(1900, 1, 1), thecontrol)
             ClearControls(thecontrol)
         Next
     End Sub
