@@ -410,6 +410,7 @@ Partial Class MainWindow
         Me.UserActions_SearchToolStripTextBox.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.UserActions_SearchToolStripTextBox.Name = "UserActions_SearchToolStripTextBox"
         Me.UserActions_SearchToolStripTextBox.Size = New System.Drawing.Size(150, 27)
+        Me.UserActions_SearchToolStripTextBox.TextBox.MinimumSize = New System.Drawing.Size(150, 0)
         Me.UserActions_SearchToolStripTextBox.ToolTipText = "Γράψτε το όνομα ή μέρος αυτού για αναζήτηση"
         '
         'UserActions_EraseSearchToolStripButton
