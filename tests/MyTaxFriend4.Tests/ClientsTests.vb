@@ -216,8 +216,8 @@ Public Class ClientsTests
                    Start(New DataUsers With {.AFM = "090000045", .Eponimo = "ΠΑΠΑΣ", .HmerominiaGennisis = #2/2/1970#, .Codes_AADE_Username = EncryptMe("papas")})
                    Dim result As String = ""
                    Reply(Sub(wizard As InsertClientsWizard) Later(
-                       Sub() wizard.BrowseFileButton.PerformClick(),
                        Sub()
+                             wizard.CSVFileTextBox.Text = csv
                              wizard.NextButton.PerformClick()
                              wizard.ClientsTableListView.Items(0).Selected = True
                              wizard.ClientsActions_DeleteToolStripMenuItem.PerformClick()
@@ -225,14 +225,10 @@ Public Class ClientsTests
                              wizard.NextButton.PerformClick()
                              result = wizard.ResultsLabel.Text
                              wizard.NextButton.PerformClick()
-                         End Sub),
-                         Sub(dialog As Form)
-                             AllControls(dialog).OfType(Of ComboBox).First(Function(c) c.Text = "").Text = csv
-                             Press(dialog, "Open")
-                         End Sub)
+                         End Sub))
                    Forms.MainWindow.Tools_InsertClientsToolStripMenuItem.PerformClick()
                    File.Delete(csv)
-                   Assert.Equal({"Εισαγωγή φορολογουμένων", "Open"}, Captions)
+                   Assert.Equal({"Εισαγωγή φορολογουμένων"}, Captions)
                    Dim backup As String = Path.GetFileName(Directory.GetFiles(DataDirectory, "mtf4_*.bak").Single())
                    Assert.Contains("Έγινε εισαγωγή 2 φορολογουμένων με 5 πεδία", result)
                    Assert.Contains(backup.ToUpper(), result)
