@@ -1,5 +1,7 @@
 Public Class FirefoxWebBrowser
     ' The ids of the look-up's answer fields, in the order of GetInfofromAMKAorAFM's list.
+    ' The row of services.dat for ActiveService, found when the window loads.
+    Private service As DataServices
     Private ReadOnly ResultIds As String() = {"amka", "amefka", "afm", "surname", "name", "father", "mother", "birthdate", "indication"}
 
     ''' <summary>
@@ -8,7 +10,7 @@ Public Class FirefoxWebBrowser
     ''' page arrives. Show on a window already open does not load it again.
     ''' </summary>
     Private Sub FirefoxWebBrowser_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim service = ServicesData.Find(Function(s) s.ServiceTag = ActiveService)
+        service = ServicesData.Find(Function(s) s.ServiceTag = ActiveService)
         If service IsNot Nothing Then Me.Text = service.ServiceText
         Gecko.CookieManager.RemoveAll()
         GeckoWebBrowser1.Navigate(GetServiceURL(ActiveService))
@@ -81,7 +83,6 @@ Public Class FirefoxWebBrowser
     ''' for keao the account that KEAOSelect chose. Nothing when the service needs none.
     ''' </summary>
     Private Function Credentials() As String()
-        Dim service = ServicesData.Find(Function(s) s.ServiceTag = ActiveService)
         If service Is Nothing Then Return Nothing
         With ActiveUserInfo
             Select Case service.ServiceRequired
