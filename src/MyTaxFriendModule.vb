@@ -283,6 +283,7 @@ Module MyTaxFriendModule
                             DatabaseVersion = reader.Value
                             reader.MoveToAttribute("Access")
                             IntroCodeCrypt = reader.Value
+                            If PassMePlease = "" Then PassMePlease = DecryptLog(IntroCodeCrypt)
                             reader.MoveToAttribute("YDText")
                             YDText = reader.Value
                             reader.MoveToAttribute("ExousiodotisiText")
@@ -300,7 +301,6 @@ Module MyTaxFriendModule
 
                     If reader.Name = "UserInfo" Then
 
-                        If PassMePlease = "" Then PassMePlease = DecryptLog(IntroCodeCrypt)
                         If PassMePlease = PassMePleaseLog And DatabaseVersion > 1 Then
                             'Password is wrong, exit function
                             reader.Close()

@@ -40,9 +40,13 @@ Public Class EntryPasswordTests
     End Sub
 
     <Fact>
-    Public Sub ClientSavedInTheFirstSessionOpensAfterRestartWithTheRightPasswordOnly()
+    Public Sub ClientSavedInASessionThatStartedWithoutClientsOpensAfterRestartWithTheRightPasswordOnly()
         UI.Run(Sub()
                    FirstRun("pass1")
+                   Reply("No")
+                   Login("pass1")
+                   UI.Restart()
+
                    Reply("Yes", "No", Sub(card As UserEdit)
                                           card.UserAFMTextBox.Text = "090000045"
                                           card.UserEponimoTextBox.Text = "Παπαδόπουλος"
