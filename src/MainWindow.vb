@@ -63,6 +63,7 @@ Public Class MainWindow
                 Next
             End If
             .EndUpdate()
+            FormArrangebySelectedUser()
             TotalUsersToolStripStatusLabel.Text = .Items.Count & " φορολογούμενοι"
         End With
         Me.Cursor = Cursors.Default
@@ -501,6 +502,8 @@ Public Class MainWindow
     End Sub
 
     Public Sub PrintActions()
+        ' Mono's PrintPreviewControl reuses a preview controller left on the document by an earlier preview, and shows nothing.
+        PrintDocuments.PrintController = New StandardPrintController
         PrintPreviewForm.PrintPreviewControl.Document = PrintDocuments
         PrintPreviewForm.Show()
         Me.Visible = False

@@ -133,4 +133,38 @@ Public Class DocumentsTests
                    Assert.False(File.Exists(RealDirectoryPath() & "mtf4.dat"))
                End Sub)
     End Sub
+    <Fact>
+    Public Sub EveryPreviewShowsItsPageAfterAnotherWasClosed()
+        UI.Run(Sub()
+                   ChooseClient()
+                   For Each document As ToolStripMenuItem In {Forms.MainWindow.Documents_YDToolStripMenuItem, Forms.MainWindow.Documents_YDToolStripMenuItem, Forms.MainWindow.Documents_ExousiodotisiToolStripMenuItem}
+                       Answer(Sub() Forms.EntypoText.EntypoTextBox.Text = "δηλώνω ότι", "Εντάξει")
+                       document.PerformClick()
+                       Pump()
+                       Dim control As PrintPreviewControl = Forms.PrintPreviewForm.PrintPreviewControl
+                       Dim shown As New Drawing.Bitmap(control.Width, control.Height)
+                       control.DrawToBitmap(shown, New Drawing.Rectangle(0, 0, control.Width, control.Height))
+                       Dim ink = From y In Enumerable.Range(0, shown.Height) From x In Enumerable.Range(0, shown.Width) Where shown.GetPixel(x, y).R < 200 AndAlso shown.GetPixel(x, y) <> shown.GetPixel(0, 0)
+                       Assert.True(ink.Count() > 100, document.Text)
+                       Forms.PrintPreviewForm.Close()
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SearchThatHidesTheChosenClientLeavesNoClientForDocuments()
+        UI.Run(Sub()
+                   UsersInfo.Add(New MyTaxFriendModule.DataUsers With {.AFM = "090000045", .Eponimo = "ΠΑΠΑΔΟΠΟΥΛΟΣ", .Onoma = "ΝΙΚΟΣ"})
+                   ChooseClient()
+                   Forms.MainWindow.UserActions_SearchToolStripTextBox.Text = "ΔΗΜΟΥ"
+                   Assert.False(Forms.MainWindow.Main_DocumentsToolStripDropDownButton.Enabled)
+                   Assert.False(Forms.MainWindow.Main_ServicesToolStripDropDownButton.Enabled)
+                   Forms.MainWindow.MainUsersListView.Items(0).Selected = True
+                   Answer(Sub() Forms.EntypoText.EntypoTextBox.Text = "δηλώνω ότι", "Εντάξει")
+                   Forms.MainWindow.Documents_YDToolStripMenuItem.PerformClick()
+                   Dim page As Drawing.Bitmap = PreviewPage()
+                   Assert.True(Find(page, "ΔΗΜΟΥ").HasValue)
+                   Assert.Null(Find(page, "ΠΑΠΑΔΟΠΟΥΛΟΣ"))
+               End Sub)
+    End Sub
 End Class

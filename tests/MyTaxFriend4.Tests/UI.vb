@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Test helper: runs each test on one thread with a message loop, as the program runs, and answers
 ''' the modal boxes (MsgBox, InputBox) and dialogs that the program opens meanwhile, in the order
-''' queued. A modal form with no answer queued is closed and noted as unexpected, so no test waits.
+''' queued, each time it is shown. A modal form with no answer queued is closed and noted as unexpected, so no test waits.
 ''' </summary>
 Module UI
     Public Captions As New List(Of String)
@@ -109,6 +109,7 @@ Module UI
     End Function
 
     Private Sub AnswerNext(sender As Object, e As EventArgs)
+        Handled.RemoveWhere(Function(o) Not o.Visible)
         Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o.Modal AndAlso o.Visible AndAlso Not Handled.Contains(o))
         If f Is Nothing Then Exit Sub
         Handled.Add(f)
