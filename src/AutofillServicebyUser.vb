@@ -230,7 +230,7 @@ Public Class AutofillServicebyUser
     End Function
 
     Private Sub ServiceHelpToolStripButton_Click(sender As Object, e As EventArgs) Handles ServiceHelpToolStripButton.Click
-        Process.Start(ServiceHelpToolStripButton.Tag)
+        OpenExternalLink(ServiceHelpToolStripButton.Tag)
     End Sub
     ''' <summary>
     ''' The help URL is stored in the button's Tag. An empty URL disables the button, so the click

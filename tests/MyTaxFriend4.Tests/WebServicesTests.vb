@@ -154,6 +154,19 @@ Public Class WebServicesTests
     End Sub
 
     <Fact>
+    Public Sub StepWindowsHelpButtonRecordsTheServicesInformationPage()
+        UI.Run(Sub()
+                   Start(Client())
+                   Reply("OK")
+                   ClickService("GovGR_Vault")
+                   Assert.True(Forms.AutofillServicebyUser.ServiceHelpToolStripButton.Enabled)
+                   Forms.AutofillServicebyUser.ServiceHelpToolStripButton.PerformClick()
+                   Assert.True(WaitFor(Function() File.ReadAllText(Opened).Contains("https://www.gov.gr/ipiresies/polites-kai-kathemerinoteta/psephiaka-eggrapha-gov-gr/psephiake-thurida")))
+                   Assert.True(Forms.AutofillServicebyUser.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ToolsLinkRecordsItsAddress()
         UI.Run(Sub()
                    Start(Client()).Tools_TKSearchToolStripMenuItem.PerformClick()
