@@ -212,7 +212,7 @@ Public Class ClientsTests
         UI.Run(Sub()
                    PassMePlease = "pass1"
                    Dim csv As String = Path.GetTempFileName()
-                   File.WriteAllLines(csv, {"ΑΦΜ;ΕΠΩΝΥΜΟ;ΟΝΟΜΑ;ΓΕΝΝΗΣΗ;ΚΩΔΙΚΟΣ", "090000045;ΠΑΠΑΣ;ΝΙΚΟΣ;;", "123456783;ΔΗΜΟΥ;ΜΑΡΙΑ;" & #3/5/1980#.ToShortDateString() & ";μυστικό"})
+                   File.WriteAllLines(csv, {"ΑΦΜ;ΕΠΩΝΥΜΟ;ΟΝΟΜΑ;ΓΕΝΝΗΣΗ;ΚΩΔΙΚΟΣ", "090000045;ΠΑΠΑΣ;ΝΙΚΟΣ;;", "123456783;ΔΗΜΟΥ;ΜΑΡΙΑ;15/03/1978;μυστικό"})
                    Start(New DataUsers With {.AFM = "090000045", .Eponimo = "ΠΑΠΑΣ", .HmerominiaGennisis = #2/2/1970#, .Codes_AADE_Username = EncryptMe("papas")})
                    Dim result As String = ""
                    Reply(Sub(wizard As InsertClientsWizard) Later(
@@ -225,6 +225,7 @@ Public Class ClientsTests
                              wizard.NextButton.PerformClick()
                              result = wizard.ResultsLabel.Text
                              wizard.NextButton.PerformClick()
+                             If wizard.DialogResult = DialogResult.None Then wizard.DialogResult = DialogResult.Cancel ' a refused row leaves the wizard open
                          End Sub))
                    Forms.MainWindow.Tools_InsertClientsToolStripMenuItem.PerformClick()
                    File.Delete(csv)
@@ -236,7 +237,7 @@ Public Class ClientsTests
                    Assert.Equal({"ΠΑΠΑΣ", "ΔΗΜΟΥ"}, Listed())
                    UsersInfo.Clear() : ImportAll()
                    Assert.Equal({"ΝΙΚΟΣ", "papas", "", "ΜΑΡΙΑ", "μυστικό"}, {UsersInfo(0).Onoma, DecryptMe(UsersInfo(0).Codes_AADE_Username), UsersInfo(0).Codes_AADE_Password, UsersInfo(1).Onoma, DecryptMe(UsersInfo(1).Codes_AADE_Password)})
-                   Assert.Equal({#2/2/1970#, #3/5/1980#}, UsersInfo.Select(Function(c) c.HmerominiaGennisis))
+                   Assert.Equal({#2/2/1970#, #3/15/1978#}, UsersInfo.Select(Function(c) c.HmerominiaGennisis))
                End Sub)
     End Sub
 
