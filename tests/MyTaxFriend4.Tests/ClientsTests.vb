@@ -26,7 +26,7 @@ Public Class ClientsTests
     ''' <summary>
     ''' Runs the steps one a tick on a timer of the test's own, as a user's clicks come one after another: a box that a step
     ''' opens is answered by the replies queued (UI answers none while one of its replies runs), and a form shown again is
-    ''' reached (UI answers a form once).
+    ''' reached (UI answers a form once while it stays shown).
     ''' </summary>
     Private Shared Sub Later(ParamArray steps As Action())
         Dim queue As New Queue(Of Action)(steps)
