@@ -133,6 +133,7 @@ Public Class DocumentsTests
                    Assert.False(File.Exists(RealDirectoryPath() & "mtf4.dat"))
                End Sub)
     End Sub
+
     <Fact>
     Public Sub EveryPreviewShowsItsPageAfterAnotherWasClosed()
         UI.Run(Sub()
@@ -144,7 +145,8 @@ Public Class DocumentsTests
                        Dim control As PrintPreviewControl = Forms.PrintPreviewForm.PrintPreviewControl
                        Dim shown As New Drawing.Bitmap(control.Width, control.Height)
                        control.DrawToBitmap(shown, New Drawing.Rectangle(0, 0, control.Width, control.Height))
-                       Dim ink = From y In Enumerable.Range(0, shown.Height) From x In Enumerable.Range(0, shown.Width) Where shown.GetPixel(x, y).R < 200 AndAlso shown.GetPixel(x, y) <> shown.GetPixel(0, 0)
+                       Dim background As Drawing.Color = shown.GetPixel(0, 0)
+                       Dim ink = From y In Enumerable.Range(0, shown.Height) From x In Enumerable.Range(0, shown.Width) Let pixel = shown.GetPixel(x, y) Where pixel.R < 200 AndAlso pixel <> background
                        Assert.True(ink.Count() > 100, document.Text)
                        Forms.PrintPreviewForm.Close()
                    Next
