@@ -316,6 +316,10 @@ Public Class MainWindow
     End Sub
 
     Private Sub PrintDocuments_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocuments.PrintPage
+        ' Mono's printer Graphics places one 1/100 inch unit at one point, and clips a text's box scaled twice over:
+        ' printing there, not the preview, is scaled to match and its text boxes are left unclipped.
+        Dim printingOnMono As Boolean = Environment.OSVersion.Platform = PlatformID.Unix AndAlso Not PrintDocuments.PrintController.IsPreview
+        If printingOnMono Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         Dim printFont As New Font("Arial", 16)
         Dim printFontbody As New Font("Arial", 10)
         Dim printFontbodygr As New Font("Arial", 8)
@@ -452,6 +456,7 @@ Public Class MainWindow
                 Dim sf As StringFormat
                 Dim area As RectangleF
                 sf = New StringFormat(StringFormatFlags.LineLimit)
+                If printingOnMono Then sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoClip
                 area = New RectangleF(50, ydposition, printwidth, printheight)
                 e.Graphics.MeasureString(Mid(YDText, TextCharsCurrent + 1), printFontbody, New SizeF(printwidth, printheight), sf, charactersOnFirstPage, linesFilled)
                 If TextCharsCurrent + charactersOnFirstPage < YDText.Length() Then
@@ -478,6 +483,7 @@ Public Class MainWindow
                 Dim sf As StringFormat
                 Dim area As RectangleF
                 sf = New StringFormat(StringFormatFlags.LineLimit)
+                If printingOnMono Then sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoClip
                 area = New RectangleF(50, ydposition, printwidth, printheight)
                 e.Graphics.MeasureString(Mid(bess, TextCharsCurrent + 1), printFontbody, New SizeF(printwidth, printheight), sf, charactersOnFirstPage, linesFilled)
                 If TextCharsCurrent + charactersOnFirstPage < bess.Length() Then

@@ -113,7 +113,9 @@ Public Class DocumentsTests
                    EksousiodotisiPerson = "" : EksousiodotisiFatherName = "" : EksousiodotisiAT = "" : EksousiodotisiAFM = "" : EksousiodotisiText = ""
                    UsersInfo.Clear() : ImportAll()
                    Assert.Equal({"ΚΩΣΤΑΣ ΝΙΚΟΥ", "ΑΝΤΩΝΙΟΣ", "ΑΕ654321", "098765430", "παραλάβει το εκκαθαριστικό"}, {EksousiodotisiPerson, EksousiodotisiFatherName, EksousiodotisiAT, EksousiodotisiAFM, EksousiodotisiText})
-                   Assert.Contains("Ο/Η υπογεγραμμένος/η ΓΙΑΝΝΗΣ ΔΗΜΟΥ", PrintToPdf())
+                   Dim printed As String = PrintToPdf()
+                   Assert.Contains("Ο/Η υπογεγραμμένος/η ΓΙΑΝΝΗΣ ΔΗΜΟΥ", printed)
+                   Assert.Contains("ΑΦΜ 098765430", printed)
                End Sub)
     End Sub
 
