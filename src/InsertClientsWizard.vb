@@ -288,6 +288,10 @@ Public Class InsertClientsWizard
                     For theword As Integer = 1 To words.Count - 1
                         .Items(.Items.Count - 1).SubItems.Add(words(theword))
                     Next
+                    ' A row shorter than the first line gets its missing fields as empty ones.
+                    For theword As Integer = words.Count To .Columns.Count - 1
+                        .Items(.Items.Count - 1).SubItems.Add("")
+                    Next
                 End With
 
 

@@ -212,7 +212,7 @@ Public Class ClientsTests
         UI.Run(Sub()
                    PassMePlease = "pass1"
                    Dim csv As String = Path.GetTempFileName()
-                   File.WriteAllLines(csv, {"ΑΦΜ;ΕΠΩΝΥΜΟ;ΟΝΟΜΑ;ΓΕΝΝΗΣΗ;ΚΩΔΙΚΟΣ", "090000045;ΠΑΠΑΣ;ΝΙΚΟΣ;;", "123456783;ΔΗΜΟΥ;ΜΑΡΙΑ;15/03/1978;μυστικό"})
+                   File.WriteAllLines(csv, {"ΑΦΜ;ΕΠΩΝΥΜΟ;ΟΝΟΜΑ;ΓΕΝΝΗΣΗ;ΚΩΔΙΚΟΣ", "090000045;ΠΑΠΑΣ;ΝΙΚΟΣ", "123456783;ΔΗΜΟΥ;ΜΑΡΙΑ;15/03/1978;μυστικό"})
                    Start(New DataUsers With {.AFM = "090000045", .Eponimo = "ΠΑΠΑΣ", .HmerominiaGennisis = #2/2/1970#, .Codes_AADE_Username = EncryptMe("papas")})
                    Dim result As String = ""
                    Reply(Sub(wizard As InsertClientsWizard) Later(
