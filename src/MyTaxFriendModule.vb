@@ -279,22 +279,24 @@ Module MyTaxFriendModule
 
                     If reader.Name = "Settings" Then
                         If reader.AttributeCount > 0 Then
-                            reader.MoveToAttribute("Version")
+                            ' An attribute that a file lacks (one saved before that field was added) reads as empty:
+                            ' the reader goes back to the element, whose Value is empty, instead of keeping the attribute before it.
+                            If Not reader.MoveToAttribute("Version") Then reader.MoveToElement()
                             DatabaseVersion = reader.Value
-                            reader.MoveToAttribute("Access")
+                            If Not reader.MoveToAttribute("Access") Then reader.MoveToElement()
                             IntroCodeCrypt = reader.Value
                             If PassMePlease = "" Then PassMePlease = DecryptLog(IntroCodeCrypt)
-                            reader.MoveToAttribute("YDText")
+                            If Not reader.MoveToAttribute("YDText") Then reader.MoveToElement()
                             YDText = reader.Value
-                            reader.MoveToAttribute("ExousiodotisiText")
+                            If Not reader.MoveToAttribute("ExousiodotisiText") Then reader.MoveToElement()
                             EksousiodotisiText = reader.Value
-                            reader.MoveToAttribute("ExousiodotisiPerson")
+                            If Not reader.MoveToAttribute("ExousiodotisiPerson") Then reader.MoveToElement()
                             EksousiodotisiPerson = reader.Value
-                            reader.MoveToAttribute("ExousiodotisiFather")
+                            If Not reader.MoveToAttribute("ExousiodotisiFather") Then reader.MoveToElement()
                             EksousiodotisiFatherName = reader.Value
-                            reader.MoveToAttribute("ExousiodotisiAFM")
+                            If Not reader.MoveToAttribute("ExousiodotisiAFM") Then reader.MoveToElement()
                             EksousiodotisiAFM = reader.Value
-                            reader.MoveToAttribute("ExousiodotisiADT")
+                            If Not reader.MoveToAttribute("ExousiodotisiADT") Then reader.MoveToElement()
                             EksousiodotisiAT = reader.Value
                         End If
                     End If
@@ -312,160 +314,160 @@ Module MyTaxFriendModule
                             UserToAdd = New DataUsers
                             With UserToAdd
 
-                                reader.MoveToAttribute("AFM")
+                                If Not reader.MoveToAttribute("AFM") Then reader.MoveToElement()
                                 .AFM = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("LastName")
+                                If Not reader.MoveToAttribute("LastName") Then reader.MoveToElement()
                                 .Eponimo = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("FirstName")
+                                If Not reader.MoveToAttribute("FirstName") Then reader.MoveToElement()
                                 .Onoma = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("FatherLastName")
+                                If Not reader.MoveToAttribute("FatherLastName") Then reader.MoveToElement()
                                 .EponimoPatera = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("FatherFirstName")
+                                If Not reader.MoveToAttribute("FatherFirstName") Then reader.MoveToElement()
                                 .OnomaPatera = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("MotherLastName")
+                                If Not reader.MoveToAttribute("MotherLastName") Then reader.MoveToElement()
                                 .EponimoMiteras = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("MotherFirstName")
+                                If Not reader.MoveToAttribute("MotherFirstName") Then reader.MoveToElement()
                                 .OnomaMiteras = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("Birthdate")
+                                If Not reader.MoveToAttribute("Birthdate") Then reader.MoveToElement()
                                 .HmerominiaGennisis = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("Birthplace")
+                                If Not reader.MoveToAttribute("Birthplace") Then reader.MoveToElement()
                                 .ToposGennisis = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("IDType")
+                                If Not reader.MoveToAttribute("IDType") Then reader.MoveToElement()
                                 .IDType = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("IDNumber")
+                                If Not reader.MoveToAttribute("IDNumber") Then reader.MoveToElement()
                                 .IDNumber = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("IDIssueDate")
+                                If Not reader.MoveToAttribute("IDIssueDate") Then reader.MoveToElement()
                                 .IDIssueDate = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("IDIssueService")
+                                If Not reader.MoveToAttribute("IDIssueService") Then reader.MoveToElement()
                                 .IDIssueService = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("TaxOffice")
+                                If Not reader.MoveToAttribute("TaxOffice") Then reader.MoveToElement()
                                 .DOY = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("AFMSoulmate")
+                                If Not reader.MoveToAttribute("AFMSoulmate") Then reader.MoveToElement()
                                 .AFMSoulmate = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("AMKASoulmate")
+                                If Not reader.MoveToAttribute("AMKASoulmate") Then reader.MoveToElement()
                                 .AMKASoulmate = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("SoulmateLastName")
+                                If Not reader.MoveToAttribute("SoulmateLastName") Then reader.MoveToElement()
                                 .EponimoSoulmate = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("SoulmateFirstName")
+                                If Not reader.MoveToAttribute("SoulmateFirstName") Then reader.MoveToElement()
                                 .OnomaSoulmate = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("AMKA")
+                                If Not reader.MoveToAttribute("AMKA") Then reader.MoveToElement()
                                 .AMKA = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("AMOAEE")
+                                If Not reader.MoveToAttribute("AMOAEE") Then reader.MoveToElement()
                                 .AM_OAEE = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("AMIKA")
+                                If Not reader.MoveToAttribute("AMIKA") Then reader.MoveToElement()
                                 .AM_IKA = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("AMDIAS")
+                                If Not reader.MoveToAttribute("AMDIAS") Then reader.MoveToElement()
                                 .AM_DIAS = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("AMOGA")
+                                If Not reader.MoveToAttribute("AMOGA") Then reader.MoveToElement()
                                 .AM_OGA = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("HomeAddressStreet")
+                                If Not reader.MoveToAttribute("HomeAddressStreet") Then reader.MoveToElement()
                                 .HomeAddress_Street = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("HomeAddressNumber")
+                                If Not reader.MoveToAttribute("HomeAddressNumber") Then reader.MoveToElement()
                                 .HomeAddress_Number = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("HomeAddressArea")
+                                If Not reader.MoveToAttribute("HomeAddressArea") Then reader.MoveToElement()
                                 .HomeAddress_Area = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("HomeAddressTK")
+                                If Not reader.MoveToAttribute("HomeAddressTK") Then reader.MoveToElement()
                                 .HomeAddress_TK = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("HomeAddressCity")
+                                If Not reader.MoveToAttribute("HomeAddressCity") Then reader.MoveToElement()
                                 .HomeAddress_City = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("HomeAddressTel")
+                                If Not reader.MoveToAttribute("HomeAddressTel") Then reader.MoveToElement()
                                 .HomeAddress_Telephone = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("IsForeginer")
+                                If Not reader.MoveToAttribute("IsForeginer") Then reader.MoveToElement()
                                 .IsForeigner = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("ForeignerCity")
+                                If Not reader.MoveToAttribute("ForeignerCity") Then reader.MoveToElement()
                                 .Foreigner_City = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("ForeignerCountry")
+                                If Not reader.MoveToAttribute("ForeignerCountry") Then reader.MoveToElement()
                                 .Foreigner_Country = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("WorkAddressStreet")
+                                If Not reader.MoveToAttribute("WorkAddressStreet") Then reader.MoveToElement()
                                 .WorkAddress_Street = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("WorkAdressNumber")
+                                If Not reader.MoveToAttribute("WorkAdressNumber") Then reader.MoveToElement()
                                 .WorkAddress_Number = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("WorkAddressArea")
+                                If Not reader.MoveToAttribute("WorkAddressArea") Then reader.MoveToElement()
                                 .WorkAddress_Area = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("WorkAddressTK")
+                                If Not reader.MoveToAttribute("WorkAddressTK") Then reader.MoveToElement()
                                 .WorkAddress_TK = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("WorkAddressCity")
+                                If Not reader.MoveToAttribute("WorkAddressCity") Then reader.MoveToElement()
                                 .WorkAddress_City = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("WorkAddressTel")
+                                If Not reader.MoveToAttribute("WorkAddressTel") Then reader.MoveToElement()
                                 .WorkAddress_Telephone = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("WorkAddressProfession")
+                                If Not reader.MoveToAttribute("WorkAddressProfession") Then reader.MoveToElement()
                                 .WorkAddress_Profession = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("WorkAddressDate")
+                                If Not reader.MoveToAttribute("WorkAddressDate") Then reader.MoveToElement()
                                 .WorkAddress_StartDate = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("Email")
+                                If Not reader.MoveToAttribute("Email") Then reader.MoveToElement()
                                 .Email = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("MobilePhone")
+                                If Not reader.MoveToAttribute("MobilePhone") Then reader.MoveToElement()
                                 .MobilePhone = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("IBAN")
+                                If Not reader.MoveToAttribute("IBAN") Then reader.MoveToElement()
                                 .IBAN = DecryptMe(reader.Value)
-                                reader.MoveToAttribute("IsDisabled")
+                                If Not reader.MoveToAttribute("IsDisabled") Then reader.MoveToElement()
                                 .ClientDisabled = DecryptMe(reader.Value)
 
-                                reader.MoveToAttribute("C1U")
+                                If Not reader.MoveToAttribute("C1U") Then reader.MoveToElement()
                                 .Codes_AADE_Username = reader.Value
-                                reader.MoveToAttribute("C1P")
+                                If Not reader.MoveToAttribute("C1P") Then reader.MoveToElement()
                                 .Codes_AADE_Password = reader.Value
-                                reader.MoveToAttribute("C1K")
+                                If Not reader.MoveToAttribute("C1K") Then reader.MoveToElement()
                                 .Codes_AADE_Key = reader.Value
-                                reader.MoveToAttribute("C2U")
+                                If Not reader.MoveToAttribute("C2U") Then reader.MoveToElement()
                                 .Codes_IKA_Username = reader.Value
-                                reader.MoveToAttribute("C2P")
+                                If Not reader.MoveToAttribute("C2P") Then reader.MoveToElement()
                                 .Codes_IKA_Password = reader.Value
-                                reader.MoveToAttribute("C2K")
+                                If Not reader.MoveToAttribute("C2K") Then reader.MoveToElement()
                                 .Codes_IKA_Key = reader.Value
-                                reader.MoveToAttribute("C3U")
+                                If Not reader.MoveToAttribute("C3U") Then reader.MoveToElement()
                                 .Codes_OAEE_Username = reader.Value
-                                reader.MoveToAttribute("C3P")
+                                If Not reader.MoveToAttribute("C3P") Then reader.MoveToElement()
                                 .Codes_OAEE_Password = reader.Value
-                                reader.MoveToAttribute("C3K")
+                                If Not reader.MoveToAttribute("C3K") Then reader.MoveToElement()
                                 .Codes_OAEE_Key = reader.Value
-                                reader.MoveToAttribute("C4U")
+                                If Not reader.MoveToAttribute("C4U") Then reader.MoveToElement()
                                 .Codes_Epimelitirio_Username = reader.Value
-                                reader.MoveToAttribute("C4P")
+                                If Not reader.MoveToAttribute("C4P") Then reader.MoveToElement()
                                 .Codes_Epimelitirio_Password = reader.Value
-                                reader.MoveToAttribute("C4K")
+                                If Not reader.MoveToAttribute("C4K") Then reader.MoveToElement()
                                 .Codes_Epimelitirio_Key = reader.Value
-                                reader.MoveToAttribute("C5U")
+                                If Not reader.MoveToAttribute("C5U") Then reader.MoveToElement()
                                 .Codes_GEMI_Username = reader.Value
-                                reader.MoveToAttribute("C5P")
+                                If Not reader.MoveToAttribute("C5P") Then reader.MoveToElement()
                                 .Codes_GEMI_Password = reader.Value
-                                reader.MoveToAttribute("C5K")
+                                If Not reader.MoveToAttribute("C5K") Then reader.MoveToElement()
                                 .Codes_GEMI_Key = reader.Value
-                                reader.MoveToAttribute("C6U")
+                                If Not reader.MoveToAttribute("C6U") Then reader.MoveToElement()
                                 .Codes_Dimos_Username = reader.Value
-                                reader.MoveToAttribute("C6P")
+                                If Not reader.MoveToAttribute("C6P") Then reader.MoveToElement()
                                 .Codes_Dimos_Password = reader.Value
-                                reader.MoveToAttribute("C6K")
+                                If Not reader.MoveToAttribute("C6K") Then reader.MoveToElement()
                                 .Codes_Dimos_Key = reader.Value
-                                reader.MoveToAttribute("C7U")
+                                If Not reader.MoveToAttribute("C7U") Then reader.MoveToElement()
                                 .Codes_Ermis_Username = reader.Value
-                                reader.MoveToAttribute("C7P")
+                                If Not reader.MoveToAttribute("C7P") Then reader.MoveToElement()
                                 .Codes_Ermis_Password = reader.Value
-                                reader.MoveToAttribute("C7K")
+                                If Not reader.MoveToAttribute("C7K") Then reader.MoveToElement()
                                 .Codes_Ermis_Key = reader.Value
-                                reader.MoveToAttribute("C8U")
+                                If Not reader.MoveToAttribute("C8U") Then reader.MoveToElement()
                                 .Codes_OAED_Username = reader.Value
-                                reader.MoveToAttribute("C8P")
+                                If Not reader.MoveToAttribute("C8P") Then reader.MoveToElement()
                                 .Codes_OAED_Password = reader.Value
-                                reader.MoveToAttribute("C8K")
+                                If Not reader.MoveToAttribute("C8K") Then reader.MoveToElement()
                                 .Codes_OAED_Key = reader.Value
 
-                                reader.MoveToAttribute("C9T")
+                                If Not reader.MoveToAttribute("C9T") Then reader.MoveToElement()
                                 .Codes_KEAO_Tameio = reader.Value
-                                reader.MoveToAttribute("C9U")
+                                If Not reader.MoveToAttribute("C9U") Then reader.MoveToElement()
                                 .Codes_KEAO_Username = reader.Value
-                                reader.MoveToAttribute("C9P")
+                                If Not reader.MoveToAttribute("C9P") Then reader.MoveToElement()
                                 .Codes_KEAO_Password = reader.Value
-                                reader.MoveToAttribute("C9K")
+                                If Not reader.MoveToAttribute("C9K") Then reader.MoveToElement()
                                 .Codes_KEAO_Key = reader.Value
 
-                                reader.MoveToAttribute("C9T2")
+                                If Not reader.MoveToAttribute("C9T2") Then reader.MoveToElement()
                                 .Codes_KEAO_Tameio2 = reader.Value
-                                reader.MoveToAttribute("C9U2")
+                                If Not reader.MoveToAttribute("C9U2") Then reader.MoveToElement()
                                 .Codes_KEAO_Username2 = reader.Value
-                                reader.MoveToAttribute("C9P2")
+                                If Not reader.MoveToAttribute("C9P2") Then reader.MoveToElement()
                                 .Codes_KEAO_Password2 = reader.Value
-                                reader.MoveToAttribute("C9K2")
+                                If Not reader.MoveToAttribute("C9K2") Then reader.MoveToElement()
                                 .Codes_KEAO_Key2 = reader.Value
 
                             End With

@@ -124,6 +124,11 @@ Public Class EntryPasswordTests
                    For Each field In GetType(DataUsers).GetFields()
                        Assert.Equal(field.GetValue(client), field.GetValue(UsersInfo.Single()))
                    Next
+                   Dim older = XDocument.Load(DataDirectory & "mtf4.dat")
+                   older.Root.Element("UserInfo").Attribute("C9T2").Remove()
+                   older.Save(DataDirectory & "mtf4.dat")
+                   ImportAll()
+                   Assert.Equal("", UsersInfo.Single().Codes_KEAO_Tameio2)
                End Sub)
     End Sub
 
