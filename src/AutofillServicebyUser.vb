@@ -41,9 +41,9 @@ Public Class AutofillServicebyUser
                 Select Case ActiveStep
                     ' Login: username, TAB to the password field, and ENTER to submit.
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                         ' Setting ActiveStep to 0 marks the service as finished, so the increment
                         ' below is skipped and RefreshForm shows the completion screen.
@@ -53,9 +53,9 @@ Public Class AutofillServicebyUser
             Case "Taxisnet_TeliKukloforiasMe"
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                         ActiveStep = 0
                 End Select
@@ -71,9 +71,9 @@ Public Class AutofillServicebyUser
             Case "GovGR_Eksousiodotisi"
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                     ' No reset to 0 here, so the step advances to 3 after typing.
                     Case 2 ' Στοιχεία επικοινωνίας
@@ -104,9 +104,9 @@ Public Class AutofillServicebyUser
             Case "GovGR_YD"
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                     Case 2 ' Στοιχεία επικοινωνίας
                         SendKeys.SendWait(FieldTextNoBlank(ActiveUserInfo.MobilePhone))
@@ -134,9 +134,9 @@ Public Class AutofillServicebyUser
             Case "GovGR_OikogeneiakiKatastasi" ' Οικογενειακή Κατάσταση
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                         ActiveStep = 0
                 End Select
@@ -144,9 +144,9 @@ Public Class AutofillServicebyUser
             Case "GovGR_Eggyterwn" ' Εγγυητές
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                         ActiveStep = 0
                 End Select
@@ -154,9 +154,9 @@ Public Class AutofillServicebyUser
             Case "GovGR_ProswriniAdeiaOdigisis"
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                         ActiveStep = 0
                 End Select
@@ -164,9 +164,9 @@ Public Class AutofillServicebyUser
             Case "GovGR_Vault"
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                         ActiveStep = 0
                 End Select
@@ -174,9 +174,9 @@ Public Class AutofillServicebyUser
             Case "EFKA_EnimerotikoSyntaksis"
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                     Case 2
                         ' ENTER submits the AMKA form, and this is the last step of the service.
@@ -189,9 +189,9 @@ Public Class AutofillServicebyUser
             Case "EOPYY_PrwtovathmiaYgeia"
                 Select Case ActiveStep
                     Case 1 ' Είσοδος
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Username))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Username)))
                         SendKeys.SendWait("{TAB}")
-                        SendKeys.SendWait(DecryptMe(ActiveUserInfo.Codes_AADE_Password))
+                        SendKeys.SendWait(FieldTextNoBlank(DecryptMe(ActiveUserInfo.Codes_AADE_Password)))
                         SendKeys.SendWait("{ENTER}")
                     Case 2
                         SendKeys.SendWait(ActiveUserInfo.AMKA)
@@ -216,14 +216,16 @@ Public Class AutofillServicebyUser
     End Sub
 
     ''' <summary>
-    ''' Non-empty text is returned unchanged. Empty text, and Nothing (which VB's &lt;&gt; treats as
+    ''' Non-empty text is returned with each of + ^ % ~ ( ) { } [ ], which SendKeys reads as keys and
+    ''' groups, in braces, so that it is typed as itself. Mono's SendKeys refuses ( ) { } [ ] in braces,
+    ''' so there only + ^ % ~ are put in them. Empty text, and Nothing (which VB's &lt;&gt; treats as
     ''' equal to ""), both give "", so nothing is typed and the following TAB simply skips the
     ''' field.
     ''' </summary>
     Private Function FieldTextNoBlank(ByVal thefield As String) As String
 
         If thefield <> "" Then
-            FieldTextNoBlank = thefield
+            FieldTextNoBlank = System.Text.RegularExpressions.Regex.Replace(thefield, If(Environment.OSVersion.Platform = PlatformID.Unix, "[+^%~]", "[+^%~(){}\[\]]"), "{$0}")
         Else
             FieldTextNoBlank = ""
         End If
