@@ -136,7 +136,7 @@ Public Class MainWindow
                     FileClose(1)
                     clverstr = Replace(iverstr, " ", ".")
 
-                    If Val(My.Application.Info.Version.Major & My.Application.Info.Version.Minor & My.Application.Info.Version.Build) < Val(iverstr) Then
+                    If New Version(My.Application.Info.Version.ToString(3)) < New Version(clverstr) Then
                         Dim anfirm As Boolean = (MsgBox("Η έκδοση " & clverstr & " είναι διαθέσιμη. Θέλετε να την κατεβάσετε και να την εγκαταστήσετε;", MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton1, "Εντοπίστηκε νέα έκδοση") = vbYes)
                         If anfirm = True Then
                             Me.Cursor = Cursors.WaitCursor
