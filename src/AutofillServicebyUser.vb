@@ -248,6 +248,8 @@ Public Class AutofillServicebyUser
         ' Shows the step count, for example "Βήμα 2 / 3" at step 2 of 3. Step 0 overwrites this
         ' title below.
         Me.Text = "Βήμα " & CStr(ActiveStep) & " / " & CStr(TotalExternalSteps)
+        ' Every case below shows a new image, so the one shown so far is let go with its file.
+        If ServiceScreenPictureBox.Image IsNot Nothing Then ServiceScreenPictureBox.Image.Dispose()
 
         ' The order of the cases matters. Case 1 comes before Case TotalExternalSteps, so a
         ' service with one step is handled as the first step, and Next is disabled by the check

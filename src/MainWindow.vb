@@ -427,6 +427,7 @@ Public Class MainWindow
             Case "YD"
                 Dim bmpView1 As New Bitmap(IO.Path.Combine(My.Application.Info.DirectoryPath, "forms", "yd.png"))
                 e.Graphics.DrawImage(bmpView1, rectorgin)
+                bmpView1.Dispose()
 
                 Dim ydposition As Integer = 315
                 e.Graphics.DrawString(YDOnoma, printFontbody, System.Drawing.Brushes.Black, 160, ydposition)
@@ -503,6 +504,7 @@ Public Class MainWindow
                 ydposition += 20
                 e.Graphics.DrawString("Ο εξουσιοδοτών", printFontbody, System.Drawing.Brushes.Black, 570, ydposition)
         End Select
+        printFont.Dispose() : printFontbody.Dispose() : printFontbodygr.Dispose()
 
 
     End Sub

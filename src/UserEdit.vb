@@ -264,13 +264,13 @@ Partial Public Class UserEdit
             End If
         End If
 
-        ' Index 0 means no fund. Any KEAO credential entered without a fund is rejected, because
+        ' Index 0, or no choice at all (-1), means no fund. Any KEAO credential entered without a fund is rejected, because
         ' WriteUserInfo would save the fund as empty.
-        If UserKEAO1TameioComboBox.SelectedIndex = 0 And (UserKEAO1UsernameTextBox.Text <> "" Or UserKEAO1PasswordTextBox.Text <> "" Or UserKEAO1KleidarithmosTextBox.Text <> "") Then
+        If UserKEAO1TameioComboBox.SelectedIndex <= 0 And (UserKEAO1UsernameTextBox.Text <> "" Or UserKEAO1PasswordTextBox.Text <> "" Or UserKEAO1KleidarithmosTextBox.Text <> "") Then
             MsgBox("Έχετε γράψει στοιχεία πρόσβασης για το ΚΕΑΟ αλλά δεν έχετε επιλέξει ταμείο.", MsgBoxStyle.Critical, "Λάθος πεδίο")
             Return True
         End If
-        If UserKEAO2TameioComboBox.SelectedIndex = 0 And (UserKEAO2UsernameTextBox.Text <> "" Or UserKEAO2PasswordTextBox.Text <> "" Or UserKEAO2KleidarithmosTextBox.Text <> "") Then
+        If UserKEAO2TameioComboBox.SelectedIndex <= 0 And (UserKEAO2UsernameTextBox.Text <> "" Or UserKEAO2PasswordTextBox.Text <> "" Or UserKEAO2KleidarithmosTextBox.Text <> "") Then
             MsgBox("Έχετε γράψει στοιχεία πρόσβασης για το ΚΕΑΟ αλλά δεν έχετε επιλέξει ταμείο.", MsgBoxStyle.Critical, "Λάθος πεδίο")
             Return True
         End If
