@@ -504,7 +504,6 @@ Public Class MainWindow
                 ydposition += 20
                 e.Graphics.DrawString("Ο εξουσιοδοτών", printFontbody, System.Drawing.Brushes.Black, 570, ydposition)
         End Select
-        printFont.Dispose() : printFontbody.Dispose() : printFontbodygr.Dispose()
 
 
     End Sub
