@@ -9,7 +9,6 @@ if ! dpkg -s $pkgs >/dev/null 2>&1; then
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq --no-install-recommends $pkgs >/dev/null
 fi
 locale -a | grep -qx el_GR.utf8 || localedef -i el_GR -f UTF-8 el_GR.UTF-8
-pgrep -x cupsd >/dev/null || cupsd
-for i in $(seq 100); do LC_ALL=C lpstat -r 2>/dev/null | grep -qx "scheduler is running" && break; sleep 0.2; done
+for i in $(seq 100); do LC_ALL=C lpstat -r 2>/dev/null | grep -qx "scheduler is running" && break; pgrep -x cupsd >/dev/null || cupsd; sleep 0.2; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
 lpadmin -d PDF
