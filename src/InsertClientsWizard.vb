@@ -1,5 +1,3 @@
-Imports MyTaxFriend4.MyTaxFriendModule
-
 ''' <summary>
 ''' A three-step wizard: pick the file, map the columns, show the result. TheStep selects which
 ''' WizardPanel is docked and visible.
@@ -496,24 +494,19 @@ Public Class InsertClientsWizard
                 'If afm exists, ask or take the existing record
                 If GetUserIndexsbyAFM(.Items(theline).SubItems(containsAFMcolumn).Text) <> -1 Then
                     If AutomaticExistingClientCheckBox.Checked = False Then
-                        ' MsgBoxStyle.AbortRetryIgnore (2) plus MsgBoxStyle.OkCancel (1) gives 3,
-                        ' which is the value of YesNoCancel. That is why the answers checked below
-                        ' are Yes, No and Cancel. MsgBoxResult and DialogResult share those
-                        ' numbers (Yes 6, No 7, Cancel 2), so the comparisons against DialogResult
-                        ' hold.
-                        Dim response As DialogResult = MsgBox("O φορολογούμενος " & UsersInfo(GetUserIndexsbyAFM(.Items(theline).SubItems(containsAFMcolumn).Text)).Eponimo & " " & UsersInfo(GetUserIndexsbyAFM(.Items(theline).SubItems(containsAFMcolumn).Text)).Onoma & " υπάρχει ήδη. Θέλετε να προσθέσετε επιπλέον στοιχεία; Αν τα στοιχεία υπάρχουν ήδη στη βάση δεδομένων, θα αντικατασταθούν.", MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, "Φορολογούμενος υπάρχει")
-                        If response = Windows.Forms.DialogResult.Yes Then
+                        Dim response As MsgBoxResult = MsgBox("O φορολογούμενος " & UsersInfo(GetUserIndexsbyAFM(.Items(theline).SubItems(containsAFMcolumn).Text)).Eponimo & " " & UsersInfo(GetUserIndexsbyAFM(.Items(theline).SubItems(containsAFMcolumn).Text)).Onoma & " υπάρχει ήδη. Θέλετε να προσθέσετε επιπλέον στοιχεία; Αν τα στοιχεία υπάρχουν ήδη στη βάση δεδομένων, θα αντικατασταθούν.", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "Φορολογούμενος υπάρχει")
+                        If response = MsgBoxResult.Yes Then
                             ' Fields that are not mapped keep their stored values.
                             datarecord = UsersInfo(GetUserIndexsbyAFM(.Items(theline).SubItems(containsAFMcolumn).Text))
                         End If
-                        If response = Windows.Forms.DialogResult.No Then
+                        If response = MsgBoxResult.No Then
                             'Ignore this line and move to the next
                             Continue For
                         End If
                         ' Cancel returns False, but rows handled before this one are already in
                         ' UsersInfo and stay there. The backup file has already been written at
                         ' this point.
-                        If response = Windows.Forms.DialogResult.Cancel Then
+                        If response = MsgBoxResult.Cancel Then
                             Return False
                         End If
                     Else
