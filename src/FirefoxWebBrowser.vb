@@ -95,7 +95,7 @@ Public Class FirefoxWebBrowser
                 Case "epimelitirio" : Return {.Codes_Epimelitirio_Username, .Codes_Epimelitirio_Password}
                 Case "gemi" : Return {.Codes_GEMI_Username, .Codes_GEMI_Password}
                 Case "keao"
-                    If ActiveUserInfoIndex = 2 And .Codes_KEAO_Username2 <> "" Then Return {.Codes_KEAO_Username2, .Codes_KEAO_Password2}
+                    If ActiveKEAOAccount = 2 And .Codes_KEAO_Username2 <> "" Then Return {.Codes_KEAO_Username2, .Codes_KEAO_Password2}
                     Return {.Codes_KEAO_Username, .Codes_KEAO_Password}
             End Select
         End With

@@ -9,7 +9,7 @@ Public Class GetInfofromAMKAorAFM
     ''' <summary>
     ''' KeyPreview is on, so Escape closes the form even while a child control has focus.
     ''' </summary>
-    Private Sub CheckAFMCorrect_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
+    Private Sub GetInfofromAMKAorAFM_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
@@ -43,7 +43,7 @@ Public Class GetInfofromAMKAorAFM
         Me.ResultsInfoLabel.Visible = False
     End Sub
 
-    Private Sub CheckAFMCorrect_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub GetInfofromAMKAorAFM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ClearAll()
         Me.CheckAFMRadioButton.Select()
     End Sub

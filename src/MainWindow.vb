@@ -474,7 +474,7 @@ Public Class MainWindow
                 e.Graphics.DrawString(YDText.Substring(TextCharsCurrent, charactersOnFirstPage), printFontbody, System.Drawing.Brushes.Black, area, sf)
 
             Case "Exousiodotisi"
-                Dim bess As String = "Ο/Η υπογεγραμμένος/η " & YDOnoma & " " & YDEponimo & " (όνομα πατρός: " & YDOnomaPatera & ") με Α.Δ.Τ. " & YDAT & " και ΑΦΜ " & thisAFM & " εξουσιοδοτώ τον " & EksousiodotisiPerson & " του " & EksousiodotisiFatherName & ", με Α.Δ.Τ. " & EksousiodotisiAT & " και ΑΦΜ " & EksousiodotisiAFM & " όπως " & EksousiodotisiText & "."
+                Dim exousiodotisiBody As String = "Ο/Η υπογεγραμμένος/η " & YDOnoma & " " & YDEponimo & " (όνομα πατρός: " & YDOnomaPatera & ") με Α.Δ.Τ. " & YDAT & " και ΑΦΜ " & thisAFM & " εξουσιοδοτώ τον " & EksousiodotisiPerson & " του " & EksousiodotisiFatherName & ", με Α.Δ.Τ. " & EksousiodotisiAT & " και ΑΦΜ " & EksousiodotisiAFM & " όπως " & EksousiodotisiText & "."
 
                 printFont = New Font(printFont, FontStyle.Underline)
                 Dim ydposition As Integer = 40
@@ -486,19 +486,19 @@ Public Class MainWindow
                 sf = New StringFormat(StringFormatFlags.LineLimit)
                 If printingOnMono Then sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoClip
                 area = New RectangleF(50, ydposition, printwidth, printheight)
-                e.Graphics.MeasureString(Mid(bess, TextCharsCurrent + 1), printFontbody, New SizeF(printwidth, printheight), sf, charactersOnFirstPage, linesFilled)
-                If TextCharsCurrent + charactersOnFirstPage < bess.Length() Then
-                    If Not bess.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = " " Then
-                        If bess.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = vbLf Then
+                e.Graphics.MeasureString(Mid(exousiodotisiBody, TextCharsCurrent + 1), printFontbody, New SizeF(printwidth, printheight), sf, charactersOnFirstPage, linesFilled)
+                If TextCharsCurrent + charactersOnFirstPage < exousiodotisiBody.Length() Then
+                    If Not exousiodotisiBody.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = " " Then
+                        If exousiodotisiBody.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = vbLf Then
                         Else
-                            While (charactersOnFirstPage > 0) AndAlso (Not bess.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = " ") AndAlso (Not bess.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = vbNullString) AndAlso (Not bess.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = vbLf)
+                            While (charactersOnFirstPage > 0) AndAlso (Not exousiodotisiBody.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = " ") AndAlso (Not exousiodotisiBody.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = vbNullString) AndAlso (Not exousiodotisiBody.Substring(TextCharsCurrent + charactersOnFirstPage, 1) = vbLf)
                                 charactersOnFirstPage -= 1
                             End While
                             charactersOnFirstPage += 1
                         End If
                     End If
                 End If
-                e.Graphics.DrawString(bess.Substring(TextCharsCurrent, charactersOnFirstPage), printFontbody, System.Drawing.Brushes.Black, area, sf)
+                e.Graphics.DrawString(exousiodotisiBody.Substring(TextCharsCurrent, charactersOnFirstPage), printFontbody, System.Drawing.Brushes.Black, area, sf)
                 ydposition += linesFilled * 40
                 e.Graphics.DrawString("Θεσσαλονίκη, " & FormatDateTime(Date.Now, DateFormat.ShortDate), printFontbody, System.Drawing.Brushes.Black, 550, ydposition)
                 ydposition += 20

@@ -16,7 +16,7 @@ Module MyTaxFriendModule
     Public GetInfoAMKAorAFM As String
 
     '==================== Autofill External
-    Public ActiveUserInfoIndex As Byte = 1 'Stores the userinfo index during export
+    Public ActiveKEAOAccount As Byte = 1 'Stores the KEAO account (1 or 2) chosen in KEAOSelect
     Public YDText As String
     Public EksousiodotisiText As String
     Public EksousiodotisiPerson As String
@@ -637,14 +637,14 @@ Module MyTaxFriendModule
 
         linetoadd = Date.Now.ToString("s") & " " & linetoadd
 
-        Dim DirectoryName As String = RealDirectoryPath() & "log.mtf"
-        If Not File.Exists(DirectoryName) Then
-            Dim sw As StreamWriter = File.CreateText(DirectoryName)
+        Dim LogFileName As String = RealDirectoryPath() & "log.mtf"
+        If Not File.Exists(LogFileName) Then
+            Dim sw As StreamWriter = File.CreateText(LogFileName)
             sw.WriteLine(linetoadd)
             sw.Flush()
             sw.Close()
         Else
-            Dim sw As StreamWriter = File.AppendText(DirectoryName)
+            Dim sw As StreamWriter = File.AppendText(LogFileName)
             sw.WriteLine(linetoadd)
             sw.Flush()
             sw.Close()

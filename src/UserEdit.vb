@@ -11,12 +11,12 @@ Partial Public Class UserEdit
         ' appends a new record, and any other value replaces that position in UsersInfo.
         OK.Tag = userindex.ToString
         If userindex = -1 Then
-            Dim DoubleriCheck As Boolean
+            Dim FillFromTaxisnet As Boolean
             Me.Focus()
-            DoubleriCheck = MsgBox("Θέλετε να συμπληρωθούν αυτόματα οι βασικές πληροφορίες χρήστη από το Taxisnet;" & vbCrLf & vbCrLf & "Αν επιλέξετε ΝΑΙ, συμπληρώστε τα στοιχεία πρόσβασης Taxisnet και πατήστε το πλήκτρο με το + για σύνδεση και άντληση των στοιχείων.", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Αυτόματη άντληση στοιχείων") = MsgBoxResult.Yes
+            FillFromTaxisnet = MsgBox("Θέλετε να συμπληρωθούν αυτόματα οι βασικές πληροφορίες χρήστη από το Taxisnet;" & vbCrLf & vbCrLf & "Αν επιλέξετε ΝΑΙ, συμπληρώστε τα στοιχεία πρόσβασης Taxisnet και πατήστε το πλήκτρο με το + για σύνδεση και άντληση των στοιχείων.", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Αυτόματη άντληση στοιχείων") = MsgBoxResult.Yes
             ' Only for a new record. Yes switches to tab 3 and focuses the Taxisnet username so
             ' the user can enter the login and fetch details there.
-            If DoubleriCheck = True Then
+            If FillFromTaxisnet = True Then
                 UserEditTabControl.SelectedIndex = 3
                 UserTaxisUsernameTextBox.Focus()
             End If
@@ -367,7 +367,7 @@ Partial Public Class UserEdit
         ShowPasswordStyleOrNot(UserOAEDPasswordTextBox)
     End Sub
 
-    Private Sub UserKEAOShowPassButton_Click(sender As Object, e As EventArgs) Handles UserKEAO1ShowPassButton.Click
+    Private Sub UserKEAO1ShowPassButton_Click(sender As Object, e As EventArgs) Handles UserKEAO1ShowPassButton.Click
         ShowPasswordStyleOrNot(UserKEAO1PasswordTextBox)
     End Sub
 
