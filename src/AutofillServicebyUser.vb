@@ -247,7 +247,7 @@ Public Class AutofillServicebyUser
     Public Sub RefreshForm()
         ' Shows the step count, for example "Βήμα 2 / 3" at step 2 of 3. Step 0 overwrites this
         ' title below.
-        Me.Text = "Βήμα " & CStr(ActiveStep) & " / " & CStr(TotalExternalSteps)
+        Me.Text = "Βήμα " & ActiveStep & " / " & TotalExternalSteps
         ' Every case below shows a new image, so the one shown so far is let go with its file.
         If ServiceScreenPictureBox.Image IsNot Nothing Then ServiceScreenPictureBox.Image.Dispose()
 

@@ -32,8 +32,8 @@ Public Class GetInfofromAMKAorAFM
 
             ' The columns take 35% and 60% of the list width; at 506 pixels that is 177 and 304,
             ' leaving room for the grid and scrollbar.
-            .Columns(0).Width = CInt(.Width * 0.35)
-            .Columns(1).Width = CInt(.Width * 0.6)
+            .Columns(0).Width = .Width * 0.35
+            .Columns(1).Width = .Width * 0.6
             .Columns(0).TextAlign = HorizontalAlignment.Right
             ' The list and its hint start hidden, so a stale or empty result is never shown after
             ' a reset.

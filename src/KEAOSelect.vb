@@ -7,7 +7,7 @@ Public Class KEAOSelect
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         ' The stored index is one-based: the first entry gives 1, and no selection (-1) gives 0.
-        MyTaxFriendModule.ActiveKEAOAccount = CByte(KEAOSelectComboBox.SelectedIndex + 1)
+        MyTaxFriendModule.ActiveKEAOAccount = KEAOSelectComboBox.SelectedIndex + 1
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

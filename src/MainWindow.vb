@@ -389,8 +389,7 @@ Public Class MainWindow
         With PrintDocuments.DefaultPageSettings
             For i As Integer = 0 To PrintDocuments.PrinterSettings.PaperSizes.Count - 1
                 If PrintDocuments.PrinterSettings.PaperSizes.Item(i).Kind = PaperKind.A4 Then
-                    Dim pageSz As PaperSize = PrintDocuments.PrinterSettings.PaperSizes(i)
-                    .PaperSize = pageSz
+                    .PaperSize = PrintDocuments.PrinterSettings.PaperSizes(i)
                     Exit For
                 End If
             Next

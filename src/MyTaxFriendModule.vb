@@ -655,7 +655,6 @@ Module MyTaxFriendModule
     '========================= VALIDATIONS ==========================================
     Public Function CheckAFM(ByVal VatNo As String) As Boolean
 
-        Dim VatStr As Object
         Dim Rest As Object
         Dim i As Integer
 
@@ -665,7 +664,6 @@ Module MyTaxFriendModule
 
             If Len(VatNo) = 9 And Val(VatNo) <> 0 Then
 
-                VatStr = LTrim(Str(Val(VatNo)))
                 Rest = 0
 
                 For i = 8 To 1 Step -1
@@ -909,7 +907,6 @@ Module MyTaxFriendModule
         Return scurrentdate
     End Function
     Private Function SayMonth(themonth As Integer) As String
-        Dim listofmonths() As String
         Dim sDigit(11) As String
         sDigit(0) = "ΙΑΝΟΥΑΡΙΟΥ"
         sDigit(1) = "ΦΕΒΡΟΥΑΡΙΟΥ"
@@ -923,9 +920,8 @@ Module MyTaxFriendModule
         sDigit(9) = "ΟΚΤΩΒΡΙΟΥ"
         sDigit(10) = "ΝΟΕΜΒΡΙΟΥ"
         sDigit(11) = "ΔΕΚΕΜΒΡΙΟΥ"
-        listofmonths = sDigit
 
-        Return listofmonths(themonth - 1)
+        Return sDigit(themonth - 1)
 
     End Function
     Private Function SayNumber(ByVal curAmount As Long) As String
@@ -990,12 +986,9 @@ Module MyTaxFriendModule
         sDigit(16) = "ΔΕΚΑΕΠΤΑ"
         sDigit(17) = "ΔΕΚΑΟΚΤΩ"
         sDigit(18) = "ΔΕΚΑΕΝΝΙΑ"
-        Dim listofnumbers() As String
-        listofnumbers = sDigit
 
         NumberLoc = iNumber - 1
-        SayUnique = listofnumbers(NumberLoc)
-        listofnumbers = Nothing
+        SayUnique = sDigit(NumberLoc)
 
     End Function
 
@@ -1011,11 +1004,8 @@ Module MyTaxFriendModule
         sDigit(6) = "ΕΒΔΟΜΗΝΤΑ"
         sDigit(7) = "ΟΓΔΟΝΤΑ"
         sDigit(8) = "ΕΝΕΝΗΝΤΑ"
-        Dim listofnumbers() As String
-        listofnumbers = sDigit
         NumberLoc = iNumber \ 10 - 1
-        SayTens = listofnumbers(NumberLoc)
-        listofnumbers = Nothing
+        SayTens = sDigit(NumberLoc)
     End Function
 
     Private Function SayHundreds(ByVal iNumber As Integer) As String
@@ -1030,11 +1020,8 @@ Module MyTaxFriendModule
         sDigit(6) = "ΕΠΤΑΚΟΣΙΑ"
         sDigit(7) = "ΟΚΤΑΚΟΣΙΑ"
         sDigit(8) = "ΕΝΝΙΑΚΟΣΙΑ"
-        Dim listofnumbers() As String
-        listofnumbers = sDigit
         NumberLoc = iNumber \ 100 - 1
-        SayHundreds = listofnumbers(NumberLoc)
-        listofnumbers = Nothing
+        SayHundreds = sDigit(NumberLoc)
     End Function
     Private Function SayThousands(ByVal iNumber As Long) As String
         bFemale = True
@@ -1066,12 +1053,9 @@ Module MyTaxFriendModule
         sDigit(16) = "ΔΕΚΑΕΠΤΑ"
         sDigit(17) = "ΔΕΚΑΟΚΤΩ"
         sDigit(18) = "ΔΕΚΑΕΝΝΙΑ"
-        Dim listofnumbers() As String
-        listofnumbers = sDigit
 
         NumberLoc = iNumber - 1
-        SayUniqueFemale = listofnumbers(NumberLoc)
-        listofnumbers = Nothing
+        SayUniqueFemale = sDigit(NumberLoc)
 
     End Function
     Private Function SayHundredsFemale(ByVal iNumber As Integer) As String
@@ -1086,11 +1070,8 @@ Module MyTaxFriendModule
         sDigit(6) = "ΕΠΤΑΚΟΣΙΕΣ"
         sDigit(7) = "ΟΚΤΑΚΟΣΙΕΣ"
         sDigit(8) = "ΕΝΝΙΑΚΟΣΙΕΣ"
-        Dim listofnumbers() As String
-        listofnumbers = sDigit
         NumberLoc = iNumber \ 100 - 1
-        SayHundredsFemale = listofnumbers(NumberLoc)
-        listofnumbers = Nothing
+        SayHundredsFemale = sDigit(NumberLoc)
     End Function
 
     '=============================================================== Directory Path
